@@ -1,9 +1,9 @@
 Imports System.ComponentModel
 Public Class Main
-    Dim WINDIR = Environment.GetEnvironmentVariable("windir", EnvironmentVariableTarget.Machine)
+    Dim WINDIR = Environment.GetEnvironmentVariable("windir")
     Private Sub GetOrb()
         ' Extracts bitmap 6801 from explorer.exe into cur.bmp for the preview.
-        Shell(WINDIR & "\W7SBC\res.exe -extract " & WINDIR & "\explorer.exe, " & WINDIR & "\W7SBC\cur.bmp, Bitmap, 6801,", AppWinStyle.MinimizedFocus)
+        Shell(WINDIR & "\W7SBC\res.exe -extract " & WINDIR & "\explorer.exe, " & WINDIR & "\W7SBC\cur.bmp, Bitmap, 6801,", AppWinStyle.MinimizedFocus, True)
         COP.ImageLocation = WINDIR & "\W7SBC\cur.bmp"
     End Sub
 
