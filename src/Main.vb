@@ -53,10 +53,7 @@ Public Class Main
     End Sub
 
     Private Sub ROEB_Click(sender As Object, e As EventArgs) Handles ROEB.Click
-        Shell(WINDIR & "\W7SBC\restore.bat", AppWinStyle.MinimizedFocus)
-        ' Shell does not wait for the batch to finish; this pause gives the restore a head start
-        ' before the orb is extracted again.
-        Threading.Thread.Sleep(300)
+        Shell(WINDIR & "\W7SBC\restore.bat", AppWinStyle.MinimizedFocus, True)
         GetOrb()
         MsgBox("Explorer backup restored!", MsgBoxStyle.Information)
     End Sub
